@@ -1,0 +1,4 @@
+Public Class DrDi
+    Public Sub Starting()
+    End Sub
+End Class

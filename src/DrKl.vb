@@ -1,0 +1,4 @@
+Public Class DrKl
+    Public Sub Starting()
+    End Sub
+End Class

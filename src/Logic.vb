@@ -1,0 +1,4 @@
+Public Class Logic
+    Public Sub Starting()
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Public Class RDiKo
+    Public Sub Starting()
+    End Sub
+End Class

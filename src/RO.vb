@@ -1,0 +1,4 @@
+Public Class RO
+    Public Sub Starting()
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Public Class RVV
+    Public Sub Starting()
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Public Class ReSe
+    Public Sub Starting()
+    End Sub
+End Class

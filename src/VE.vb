@@ -1,0 +1,4 @@
+Public Class VE
+    Public Sub Starting()
+    End Sub
+End Class

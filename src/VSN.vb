@@ -1,0 +1,4 @@
+Public Class VSN
+    Public Sub Starting()
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Public Class Zont
+    Public Sub Starting()
+    End Sub
+End Class

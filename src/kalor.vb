@@ -1,0 +1,4 @@
+Public Class kalor
+    Public Sub Starting()
+    End Sub
+End Class
