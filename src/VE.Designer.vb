@@ -4,9 +4,71 @@ Partial Class VE
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.Label1 = New Label
+        Me.TextBox1 = New TextBox
+        Me.Label2 = New Label
+        Me.TextBox2 = New TextBox
+        Me.Label3 = New Label
+        Me.TextBox3 = New TextBox
+        Me.Label4 = New Label
+        Me.TextBox4 = New TextBox
+        Me.Label5 = New Label
+        Me.TextBox5 = New TextBox
+        Me.Label6 = New Label
         Me.SuspendLayout()
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New Point(10, 13)
+        Me.Label1.Text = "Высота канала h, м"
+        Me.TextBox1.Location = New Point(240, 10)
+        Me.TextBox1.Size = New Size(120, 20)
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New Point(10, 43)
+        Me.Label2.Text = "Температура внутри tв, °C"
+        Me.TextBox2.Location = New Point(240, 40)
+        Me.TextBox2.Size = New Size(120, 20)
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New Point(10, 73)
+        Me.Label3.Text = "Температура снаружи tн, °C"
+        Me.TextBox3.Location = New Point(240, 70)
+        Me.TextBox3.Size = New Size(120, 20)
+        Me.TextBox3.Text = "5"
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New Point(10, 103)
+        Me.Label4.Text = "Сечение канала AxB, мм"
+        Me.TextBox4.Location = New Point(240, 100)
+        Me.TextBox4.Size = New Size(120, 20)
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New Point(10, 133)
+        Me.Label5.Text = "Сумма КМС Σζ"
+        Me.TextBox5.Location = New Point(240, 130)
+        Me.TextBox5.Size = New Size(120, 20)
+        Me.Label6.Location = New Point(10, 170)
+        Me.Label6.Size = New Size(420, 60)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.TextBox3)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.TextBox4)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.TextBox5)
+        Me.Controls.Add(Me.Label6)
         Me.Name = "VE"
-        Me.Size = New System.Drawing.Size(533,381)
+        Me.Size = New Size(533, 381)
         Me.ResumeLayout(False)
+        Me.PerformLayout()
     End Sub
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents TextBox4 As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents TextBox5 As TextBox
+    Friend WithEvents Label6 As Label
 End Class
