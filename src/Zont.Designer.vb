@@ -4,9 +4,61 @@ Partial Class Zont
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
+        Me.RadioButton1 = New RadioButton
+        Me.RadioButton2 = New RadioButton
+        Me.Label1 = New Label
+        Me.TextBox1 = New TextBox
+        Me.Label2 = New Label
+        Me.TextBox2 = New TextBox
+        Me.Label3 = New Label
+        Me.TextBox3 = New TextBox
+        Me.Label4 = New Label
         Me.SuspendLayout()
+        Me.RadioButton1.AutoSize = True
+        Me.RadioButton1.Checked = True
+        Me.RadioButton1.Location = New Point(10, 10)
+        Me.RadioButton1.Text = "вытяжная шахта"
+        Me.RadioButton2.AutoSize = True
+        Me.RadioButton2.Location = New Point(240, 10)
+        Me.RadioButton2.Text = "приточная шахта"
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New Point(10, 43)
+        Me.Label1.Text = "Расход воздуха L, м³/ч"
+        Me.TextBox1.Location = New Point(240, 40)
+        Me.TextBox1.Size = New Size(120, 20)
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New Point(10, 73)
+        Me.Label2.Text = "Сечение шахты D или AxB, мм"
+        Me.TextBox2.Location = New Point(240, 70)
+        Me.TextBox2.Size = New Size(120, 20)
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New Point(10, 103)
+        Me.Label3.Text = "Зазор зонта h/D"
+        Me.TextBox3.Location = New Point(240, 100)
+        Me.TextBox3.Size = New Size(120, 20)
+        Me.Label4.Location = New Point(10, 140)
+        Me.Label4.Size = New Size(420, 100)
+        Me.Controls.Add(Me.RadioButton1)
+        Me.Controls.Add(Me.RadioButton2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.TextBox2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.TextBox3)
+        Me.Controls.Add(Me.Label4)
         Me.Name = "Zont"
-        Me.Size = New System.Drawing.Size(525,377)
+        Me.Size = New Size(525, 377)
         Me.ResumeLayout(False)
+        Me.PerformLayout()
     End Sub
+    Friend WithEvents RadioButton1 As RadioButton
+    Friend WithEvents RadioButton2 As RadioButton
+    Friend WithEvents Label1 As Label
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents Label4 As Label
 End Class
