@@ -39,19 +39,19 @@ Public Class PartsTests
         End Using
     End Sub
 
-    ' 500×400, f = 0.5: v = 720/3600/0.1 = 2.00 м/с, Pd = 2.4 Па. Grille: ζ = ((0.707·0.7071 + 0.5)/0.5)²
-    ' = 4.00, ΔP = 9.6 Па; mesh: ζ = 1.3·0.5 + (2 − 1)² = 1.65, ΔP = 4.0 Па.
+    ' 500×400, f = 0.5: face v = 720/3600/0.2 = 1.00 м/с, free section 2.00 м/с, Pd = 0.6 Па.
+    ' Grille: ζ = ((0.707·0.7071 + 0.5)/0.5)² = 4.00, ΔP = 2.4 Па; mesh: ζ = 1.3·0.5 + (2 − 1)² = 1.65, ΔP = 1.0 Па.
     <Fact> Public Sub ReSeGrilleAndMesh()
         Using p As New ReSe
             p.TextBox1.Text = "720"
             p.TextBox2.Text = "500"
             p.TextBox3.Text = "400"
             p.TextBox4.Text = "0.5"
-            Assert.Contains("v = 2.00 м/с", p.Label4.Text)
-            Assert.Contains("ΔP = 9.6 Па", p.Label4.Text)
+            Assert.Contains("сечении 2.00 м/с, во фронте v = 1.00 м/с", p.Label4.Text)
+            Assert.Contains("ΔP = 2.4 Па", p.Label4.Text)
             p.RadioButton2.Checked = True
             Assert.Contains("ζ = 1.65", p.Label4.Text)
-            Assert.Contains("ΔP = 4.0 Па", p.Label4.Text)
+            Assert.Contains("ΔP = 1.0 Па", p.Label4.Text)
         End Using
     End Sub
 End Class
