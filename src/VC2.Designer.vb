@@ -41,7 +41,7 @@ Partial Class VC2
         Me.BK2 = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
-        Me.XXX = New System.Windows.Forms.ImageList(Me.components)
+        Me.windowpic = New System.Windows.Forms.ImageList(Me.components)
         Me.HELP = New System.Windows.Forms.Label
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.Label3 = New System.Windows.Forms.Label
@@ -297,20 +297,20 @@ Partial Class VC2
         '
         Me.Label2.BackColor = System.Drawing.Color.Transparent
         Me.Label2.ImageIndex = 3
-        Me.Label2.ImageList = Me.XXX
+        Me.Label2.ImageList = Me.windowpic
         Me.Label2.Location = New System.Drawing.Point(749, 489)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(40, 40)
         Me.Label2.TabIndex = 91
         '
-        'XXX
+        'windowpic
         '
-        Me.XXX.ImageStream = CType(resources.GetObject("XXX.ImageStream"), System.Windows.Forms.ImageListStreamer)
-        Me.XXX.TransparentColor = System.Drawing.Color.White
-        Me.XXX.Images.SetKeyName(0, "bx.bmp")
-        Me.XXX.Images.SetKeyName(1, "bd.bmp")
-        Me.XXX.Images.SetKeyName(2, "bs.bmp")
-        Me.XXX.Images.SetKeyName(3, "bw.bmp")
+        Me.windowpic.ImageStream = CType(resources.GetObject("windowpic.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.windowpic.TransparentColor = System.Drawing.Color.White
+        Me.windowpic.Images.SetKeyName(0, "bx.bmp")
+        Me.windowpic.Images.SetKeyName(1, "bd.bmp")
+        Me.windowpic.Images.SetKeyName(2, "bs.bmp")
+        Me.windowpic.Images.SetKeyName(3, "bw.bmp")
         '
         'HELP
         '
@@ -343,7 +343,7 @@ Partial Class VC2
         '
         Me.Label3.BackColor = System.Drawing.Color.Transparent
         Me.Label3.ImageIndex = 3
-        Me.Label3.ImageList = Me.XXX
+        Me.Label3.ImageList = Me.windowpic
         Me.Label3.Location = New System.Drawing.Point(749, 449)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(40, 40)
@@ -353,7 +353,7 @@ Partial Class VC2
         '
         Me.Label4.BackColor = System.Drawing.Color.Transparent
         Me.Label4.ImageIndex = 3
-        Me.Label4.ImageList = Me.XXX
+        Me.Label4.ImageList = Me.windowpic
         Me.Label4.Location = New System.Drawing.Point(749, 408)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(40, 40)
@@ -649,7 +649,7 @@ Partial Class VC2
     Friend WithEvents Vsn1 As Vent_Calc2.VSN
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents XXX As System.Windows.Forms.ImageList
+    Friend WithEvents windowpic As System.Windows.Forms.ImageList
     Friend WithEvents HELP As System.Windows.Forms.Label
     Friend WithEvents Fvv1 As Vent_Calc2.FVV
     Friend WithEvents Zont1 As Vent_Calc2.Zont

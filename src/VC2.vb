@@ -182,7 +182,7 @@ Public Class VC2
     End Sub
 
     ''' <summary>
-    ''' The hover images for the three window buttons are 0, 1 and 2 in the XXX list; 3 is the idle
+    ''' The hover images for the three window buttons are 0, 1 and 2 in the windowpic list; 3 is the idle
     ''' image they all return to.
     ''' </summary>
     Private Sub X_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.MouseEnter
