@@ -168,15 +168,15 @@ Public Class VC2
     ''' <summary>
     ''' End stops the whole application at once, without the usual form closing sequence.
     ''' </summary>
-    Private Sub X_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.Click
+    Private Sub Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.Click
         End
     End Sub
 
-    Private Sub Y_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.Click
+    Private Sub Minimize_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.Click
         Form.ActiveForm.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub Z_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.Click
+    Private Sub License_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.Click
         Hide_all()
         licenziya.Visible = True
     End Sub
@@ -185,27 +185,27 @@ Public Class VC2
     ''' The hover images for the three window buttons are 0, 1 and 2 in the windowpic list; 3 is the idle
     ''' image they all return to.
     ''' </summary>
-    Private Sub X_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.MouseEnter
+    Private Sub Close_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.MouseEnter
         Label2.ImageIndex = 0
     End Sub
 
-    Private Sub X_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.MouseLeave
+    Private Sub Close_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.MouseLeave
         Label2.ImageIndex = 3
     End Sub
 
-    Private Sub Y_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.MouseEnter
+    Private Sub Minimize_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.MouseEnter
         Label3.ImageIndex = 1
     End Sub
 
-    Private Sub Y_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.MouseLeave
+    Private Sub Minimize_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label3.MouseLeave
         Label3.ImageIndex = 3
     End Sub
 
-    Private Sub Z_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.MouseEnter
+    Private Sub License_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.MouseEnter
         Label4.ImageIndex = 2
     End Sub
 
-    Private Sub Z_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.MouseLeave
+    Private Sub License_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label4.MouseLeave
         Label4.ImageIndex = 3
     End Sub
 
